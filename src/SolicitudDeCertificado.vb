@@ -19,8 +19,20 @@ Public Class SolicitudDeCertificado
             ' Quotes are stripped so no field can close the quoted -subj argument early. With O
             ' "Acme", CN "Ana" and CUIT 20123456789, the subject is
             ' /C=AR/O=Acme/CN=Ana/serialNumber=CUIT 20123456789.
-            Shell(path & "\openssl req -new -key privada -subj ""/C=AR/O=" + TbRazonSocial.Text.Replace("""", "") + "/CN=" + TbResponsable.Text.Replace("""", "") + "/serialNumber=CUIT " + TbCuit.Text.Replace("""", "") + """ -out PedidoCSR", AppWinStyle.MinimizedFocus)
+            ' openssl is waited for, and only its success completes the request.
+            Dim resultado As Integer = -1
+            Try
+                Using openssl As Process = Process.Start(New ProcessStartInfo(path & "\openssl", "req -new -key privada -subj ""/C=AR/O=" + TbRazonSocial.Text.Replace("""", "") + "/CN=" + TbResponsable.Text.Replace("""", "") + "/serialNumber=CUIT " + TbCuit.Text.Replace("""", "") + """ -out PedidoCSR") With {.WindowStyle = ProcessWindowStyle.Minimized})
+                    openssl.WaitForExit()
+                    resultado = openssl.ExitCode
+                End Using
+            Catch ex As System.ComponentModel.Win32Exception
+            End Try
 
+            If resultado <> 0 Then
+                MessageBox.Show("No se pudo generar el Pedido", "Pedido no Completado", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
             MsgBox("Pedido Completado")
             Me.Close()
 
@@ -29,8 +41,8 @@ Public Class SolicitudDeCertificado
 
     Private Sub SolicitudDeCertificado_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         'obteniendo las imagenes de los recursos
-        imgPedido = Image.FromHbitmap(My.Resources.GenSolicitud.GetHbitmap())
-        imgPedidohover = Image.FromHbitmap(My.Resources.GenSolicitudHover.GetHbitmap())
+        imgPedido = My.Resources.GenSolicitud
+        imgPedidohover = My.Resources.GenSolicitudHover
 
         'asignando un estado inicial de imagen para el botón
 

@@ -29,13 +29,22 @@ Public Class SolicitudDeCertificadoTests
             Assert.Equal(1, ClickGenerar(form).Count)
             Assert.True(form.IsDisposed)
         End Using
-        Dim subject = ""
-        Dim hasta = Date.Now.AddSeconds(30)
-        Do Until subject.StartsWith("subject=") OrElse Date.Now > hasta
-            Threading.Thread.Sleep(200)
-            subject = Run(dir, "openssl", "req -in PedidoCSR -noout -subject")
-        Loop
+        Dim subject = Run(dir, "openssl", "req -in PedidoCSR -noout -subject")
         Assert.Equal("subject=C = AR, O = Acme SA, CN = Ana Perez, serialNumber = CUIT 20123456789", subject.Trim())
+    End Sub
+
+    <Fact>
+    Public Sub GenerarWithoutTheKeyOrTheToolShowsItsMessageAndStaysOpen()
+        Dim dir = WorkingDirectory()
+        Using form = Open()
+            Fill(form, "Acme", "Ana Perez", "20123456789")
+            File.Delete(Path.Combine(dir, "privada"))
+            Assert.Equal({"Pedido no Completado"}, ClickGenerar(form))
+            File.Delete(Path.Combine(dir, "openssl"))
+            Assert.Equal({"Pedido no Completado"}, ClickGenerar(form))
+            Assert.False(form.IsDisposed)
+        End Using
+        Assert.False(File.Exists(Path.Combine(dir, "PedidoCSR")))
     End Sub
 
     <Fact>
