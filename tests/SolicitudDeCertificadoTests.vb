@@ -55,7 +55,6 @@ Public Class SolicitudDeCertificadoTests
             Assert.Equal({"Los Campos deben estar todos Completos"}, ClickGenerar(form))
             Assert.False(form.IsDisposed)
         End Using
-        Threading.Thread.Sleep(1000)
         Assert.False(File.Exists(Path.Combine(dir, "PedidoCSR")))
     End Sub
 
