@@ -1,4 +1,4 @@
-' One test a job of the window, each through SolicitudDeCertificado as the program builds it.
+' Tests of the window's start, hover and request, each through SolicitudDeCertificado as the program builds it.
 Public Class SolicitudDeCertificadoTests
 
     <Fact>
